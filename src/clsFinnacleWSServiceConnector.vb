@@ -42,6 +42,7 @@ Public Class clsFinnacleWSServiceConnector
 
         Dim objISO8583C24TransactionsRequest As FinnacleWebService.C24TransactionsRequest = New FinnacleWebService.C24TransactionsRequest()
         objISO8583C24TransactionsRequest.ISO8583_FINACLE_MTI200_Interchange = New FinnacleWebService.ISO8583_FINACLE_MTI200_Interchange()
+        objISO8583C24TransactionsRequest.ISO8583_FINACLE_MTI200_Interchange.ProcessingCode = New FinnacleWebService.ISO8583_FINACLE_MTI200_InterchangeProcessingCode()
         Dim objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort As FinnacleWebService.HP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPortSoapClient = New FinnacleWebService.HP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPortSoapClient()
         Dim objISO8583C24TransactionsResponse As FinnacleWebService.C24TransactionsResponse = New FinnacleWebService.C24TransactionsResponse()
 
