@@ -1,7 +1,6 @@
 ' Stand-in for the bank's C24 processing service, which can't be had here. It hosts the generated
 ' contract over SOAP 1.1 (basicHttpBinding) at http://localhost:<port>/ and computes each MTI 210
 ' reply from the MTI 200 it receives. Start: mono C24ServiceStandIn.exe [port], default 8024.
-Imports System.ServiceModel
 Imports FinnacleWSConnector.FinnacleWebService
 
 Public Class C24ServiceStandIn
