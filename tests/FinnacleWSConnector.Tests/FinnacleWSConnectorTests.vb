@@ -29,7 +29,7 @@ Public Class SendAndReceiveTests
         "<AcID1>0012010100001</AcID1><AcID2>0012010100002</AcID2><AmountTransaction>150000</AmountTransaction>" &
         "<TransactionCurrencyCode>INR</TransactionCurrencyCode><DCCID>ATM</DCCID><PrivateUse125>CARD</PrivateUse125></Request>"
 
-    Private Shared Function Send(ByVal requestXml As String) As XmlElement
+    Friend Shared Function Send(ByVal requestXml As String) As XmlElement
         Dim reply As New XmlDocument
         reply.LoadXml(New FinnacleWSConnector.clsFinnacleWSServiceConnector().SendAndReceive(requestXml))
         Return reply.DocumentElement
@@ -74,7 +74,7 @@ Public Class NoServiceTests
 
     <Fact>
     Public Sub NoServiceListeningThrows()
-        Dim ex = Assert.Throws(Of FinnacleWSConnector.FinnacleWSConnectorException)(Function() New FinnacleWSConnector.clsFinnacleWSServiceConnector().SendAndReceive(SendAndReceiveTests.Request))
+        Dim ex = Assert.Throws(Of FinnacleWSConnector.FinnacleWSConnectorException)(Function() SendAndReceiveTests.Send(SendAndReceiveTests.Request))
         Assert.IsAssignableFrom(Of CommunicationException)(ex.InnerException)
     End Sub
 
