@@ -2,6 +2,7 @@
 ' the original error as InnerException.
 Imports System.Runtime.Serialization
 
+<Serializable>
 Public Class FinnacleWSConnectorException
     Inherits Exception
 
@@ -17,6 +18,7 @@ Public Class FinnacleWSConnectorException
     End Sub
 
     Protected Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+        MyBase.New(info, context)
     End Sub
 
 End Class

@@ -49,6 +49,14 @@ Public Class SendAndReceiveTests
         Dim notXml = Assert.Throws(Of FinnacleWSConnector.FinnacleWSConnectorException)(Sub() Send("STAN=123456"))
         Assert.IsType(Of XmlException)(notXml.InnerException)
 
+        ' The cause survives serialization, as when the exception crosses an application domain.
+        Dim stream As New IO.MemoryStream
+        Dim formatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        formatter.Serialize(stream, notXml)
+        stream.Position = 0
+        Dim copy As FinnacleWSConnector.FinnacleWSConnectorException = formatter.Deserialize(stream)
+        Assert.IsType(Of XmlException)(copy.InnerException)
+
         Dim noStan = Assert.Throws(Of FinnacleWSConnector.FinnacleWSConnectorException)(Sub() Send(Request.Replace("<STAN>123456</STAN>", "")))
         Assert.IsType(Of NullReferenceException)(noStan.InnerException)
     End Sub
