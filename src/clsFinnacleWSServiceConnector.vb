@@ -49,7 +49,7 @@ Public Class clsFinnacleWSServiceConnector
         Try
 
             ' The client is opened before any field is mapped, so a bad request still opens a
-            ' channel; the Finally block closes it on every path.
+            ' channel; the Finally block closes it on every path, or aborts it once it has faulted.
             objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort.Open()
 
             ' GetElementsByTagName searches the whole document in document order, so the first
@@ -121,7 +121,11 @@ Public Class clsFinnacleWSServiceConnector
             Throw ex
 
         Finally
-            objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort.Close()
+            If objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort.State = ServiceModel.CommunicationState.Faulted Then
+                objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort.Abort()
+            Else
+                objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort.Close()
+            End If
         End Try
 
     End Function
