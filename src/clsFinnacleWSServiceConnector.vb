@@ -18,13 +18,11 @@ Public Class clsFinnacleWSServiceConnector
     Public Function SendAndReceive(ByVal RequestXml As String) As String
         Try
 
-            Dim ResponseXml As String = ""
             Dim xmlRequestDoc As New Xml.XmlDocument
             ' LoadXml throws on text that is not well formed, and the Catch below wraps that error
             ' before any service call is made.
             xmlRequestDoc.LoadXml(RequestXml)
-            ResponseXml = CallISO(xmlRequestDoc)
-            Return ResponseXml
+            Return CallISO(xmlRequestDoc)
 
         Catch ex As Exception
             ' The message is empty, so the real cause is only reachable through InnerException.
@@ -90,32 +88,32 @@ Public Class clsFinnacleWSServiceConnector
             ' interchange is stored on the response object created above.
             objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange = objHP_Solutions_FSI_ISO8583_C24ProcessingService_ChannelTransactionsPort.C24Transactions(objISO8583C24TransactionsRequest.ISO8583_FINACLE_MTI200_Interchange)
 
-            Dim xmlFinaleResponse As New Xml.XmlDocument
+            Dim xmlFinalResponse As New Xml.XmlDocument
 
             ' The reply root is named XML, and each field becomes a child element, added in this
             ' fixed order.
-            Dim xmlElm1 As Xml.XmlElement = xmlFinaleResponse.CreateElement("XML")
-            xmlFinaleResponse.AppendChild(xmlElm1)
+            Dim xmlRootElement As Xml.XmlElement = xmlFinalResponse.CreateElement("XML")
+            xmlFinalResponse.AppendChild(xmlRootElement)
 
             ' The reply echoes most request fields but not FunctionCode, AcID1, AcID2, the amount
             ' or the currency code. It adds ActionCode and AdditionalPrivateData from the service.
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "TransactionType", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ProcessingCode.TransactionType)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "AccountType1", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ProcessingCode.AccountType1)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "AccountType2", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ProcessingCode.AccountType2)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "STAN", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.STAN)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "DateTimeLocalTransaction", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DateTimeLocalTransaction)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "DateSettlement", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DateSettlement)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "DateCapture", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DateCapture)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "AcquirerID", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.AcquirerID)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "ExtendedPAN", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ExtendedPAN)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "RRN", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.RRN)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "ActionCode", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ActionCode)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "AdditionalPrivateData", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.AdditionalPrivateData)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "DCCID", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DCCID)
-            AddXMLNode(xmlFinaleResponse, xmlElm1, "PrivateUse125", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.PrivateUse125)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "TransactionType", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ProcessingCode.TransactionType)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "AccountType1", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ProcessingCode.AccountType1)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "AccountType2", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ProcessingCode.AccountType2)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "STAN", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.STAN)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "DateTimeLocalTransaction", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DateTimeLocalTransaction)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "DateSettlement", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DateSettlement)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "DateCapture", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DateCapture)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "AcquirerID", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.AcquirerID)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "ExtendedPAN", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ExtendedPAN)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "RRN", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.RRN)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "ActionCode", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.ActionCode)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "AdditionalPrivateData", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.AdditionalPrivateData)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "DCCID", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.DCCID)
+            AddXMLNode(xmlFinalResponse, xmlRootElement, "PrivateUse125", objISO8583C24TransactionsResponse.ISO8583_FINACLE_MTI210_Interchange.PrivateUse125)
 
             ' InnerXml gives the serialized root without an XML declaration, since none was added.
-            Return xmlFinaleResponse.InnerXml
+            Return xmlFinalResponse.InnerXml
 
         Catch ex As Exception
             Throw ex
@@ -138,11 +136,11 @@ Public Class clsFinnacleWSServiceConnector
     ''' </summary>
     Private Function AddXMLNode(ByVal xmlDoc As Xml.XmlDocument, ByVal parentNode As Xml.XmlElement, ByVal strNode As String, ByVal strNodeText As String) As Xml.XmlElement
 
-        Dim A As Xml.XmlElement = xmlDoc.CreateElement(strNode)
-        Dim b As Xml.XmlText = xmlDoc.CreateTextNode(strNodeText)
-        parentNode.AppendChild(A)
-        A.AppendChild(b)
-        Return A
+        Dim xmlNode As Xml.XmlElement = xmlDoc.CreateElement(strNode)
+        Dim xmlNodeText As Xml.XmlText = xmlDoc.CreateTextNode(strNodeText)
+        parentNode.AppendChild(xmlNode)
+        xmlNode.AppendChild(xmlNodeText)
+        Return xmlNode
 
     End Function
 
